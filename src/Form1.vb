@@ -214,16 +214,16 @@ Public Class Form1
         If (GLO.lang = "i") Then
             Dim numform As Form2 = New Form2
             If (System.Globalization.CultureInfo.CurrentCulture.TwoLetterISOLanguageName = "es") Then
-                numform.ikRadioEsp.Checked = True
+                numform.txtEspanol.Checked = True
             Else
-                numform.krEngl.Checked = True
+                numform.txtEnglish.Checked = True
             End If
             numform.ShowDialog()
 
 
             GLO.lang = "es"
 
-            If numform.krEngl.Checked Then
+            If numform.txtEnglish.Checked Then
                 GLO.lang = "en"
             End If
         End If
@@ -236,10 +236,10 @@ Public Class Form1
         ksegdia = 24 * 3600
 
         If (GLO.units = "i") Then
-            ' In imperial mode, the boxes get the fixed values 0.123 and 0.055 instead of the
-            ' saved ones. For example, 0.123 / 0.176110184 gives 0.698.
-            txtRsi.Text = CStr(Math.Round((rValCapAir / 0.176110184), 3))
-            txtRse.Text = CStr(Math.Round((rValAislante / 0.176110184), 3))
+            ' In imperial mode, the saved SI values are converted for the boxes. For example,
+            ' 0.123 / 0.176110184 gives 0.698.
+            txtRsi.Text = CStr(Math.Round((GLO.ri / 0.176110184), 3))
+            txtRse.Text = CStr(Math.Round((GLO.re / 0.176110184), 3))
         End If
 
         MostrarMensajes()
@@ -300,6 +300,13 @@ Public Class Form1
                 kCte.vAgregarDato(My.Resources.KPathPIgnor)
                 kCte.vAgregarDato(openFileDialog_cte.FileName)
                 kCte.vSalvaXml(openFileDialog_cte.FileName)
+                Using lector As New IO.StreamReader(openFileDialog_cte.FileName)
+                    tabla_aux.datos = CType(New Xml.Serialization.XmlSerializer(GetType(clsDatosCte)).Deserialize(lector), clsDatosCte)
+                End Using
+                lbltitulo.Text = IO.Path.GetFileName(openFileDialog_cte.FileName)
+                Using dialogo As New SeleccionCerramientos
+                    dialogo.ShowDialog(Me)
+                End Using
             End If
         End If
     End Sub
@@ -404,6 +411,7 @@ Public Class Form1
     Private Sub kCerrar(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblcerrar.Click
 
         'Cerrar la aplicación
+        Me.Close()
         Application.Exit()
 
     End Sub

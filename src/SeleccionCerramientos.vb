@@ -52,7 +52,9 @@ Public Class SeleccionCerramientos
     End Sub
 
     Private Sub SeleccionCerramientos_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-
+        For Each cerramiento As clsCerramiento In tabla_aux.datos.Cerramientos_Agrupados
+            lstCerramientos.Items.Add(cerramiento.Nombre_Cerramiento)
+        Next
     End Sub
 
     Private Sub lstCerramientos_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lstCerramientos.SelectedIndexChanged

@@ -42,7 +42,7 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("none")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("i")>  _
         Public Property lang() As String
             Get
                 Return CType(Me("lang"),String)
@@ -78,7 +78,7 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("si")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("m")>  _
         Public Property units() As String
             Get
                 Return CType(Me("units"),String)
