@@ -94,6 +94,11 @@ Public Class Pruebas
             f.Button2.PerformClick()
             Assert.Equal("0.56 1.34 0.51 5.87", Resultados(f))
             Assert.Equal(2, u.Vistos.Count)
+
+            ' Layer order counts: with the insulation outside, U stays while the admittance rises.
+            Clipboard.SetText(CAPAS.Replace("0.115 0.85 1800 1000", "X").Replace("0.05 0.035 30 1450", "0.115 0.85 1800 1000").Replace("X", "0.05 0.035 30 1450"))
+            f.Button2.PerformClick()
+            Assert.Equal("0.56 4.87 0.33 6.43", Resultados(f))
             f.Close()
         End Using
     End Sub
