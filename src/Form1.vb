@@ -204,9 +204,6 @@ Public Class Form1
 
     Private Sub kCargaVariables(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
 
-        Dim rValAislante As Double = 0.055
-        Dim rValCapAir As Double = 0.123
-
         If (Not clsComprobaciones.bComprueba()) Then
             kComprobacionesIncorrecta()
         End If
@@ -300,9 +297,7 @@ Public Class Form1
                 kCte.vAgregarDato(My.Resources.KPathPIgnor)
                 kCte.vAgregarDato(openFileDialog_cte.FileName)
                 kCte.vSalvaXml(openFileDialog_cte.FileName)
-                Using lector As New IO.StreamReader(openFileDialog_cte.FileName)
-                    tabla_aux.datos = CType(New Xml.Serialization.XmlSerializer(GetType(clsDatosCte)).Deserialize(lector), clsDatosCte)
-                End Using
+                tabla_aux.datos = clsDatosCte.Leer(openFileDialog_cte.FileName)
                 lbltitulo.Text = IO.Path.GetFileName(openFileDialog_cte.FileName)
                 Using dialogo As New SeleccionCerramientos
                     dialogo.ShowDialog(Me)

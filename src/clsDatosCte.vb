@@ -4,6 +4,12 @@
 Public Class clsDatosCte
     Public Cerramientos_Agrupados As New List(Of clsCerramiento)
     Public Elementos_Agrupados As New List(Of clsElemento)
+
+    Public Shared Function Leer(ByVal sFichero As String) As clsDatosCte
+        Using lector As New IO.StreamReader(sFichero)
+            Return CType(New Xml.Serialization.XmlSerializer(GetType(clsDatosCte)).Deserialize(lector), clsDatosCte)
+        End Using
+    End Function
 End Class
 
 ''' <summary>A closure: its element IDs in layer order and their thicknesses in metres.</summary>

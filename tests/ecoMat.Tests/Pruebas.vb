@@ -207,9 +207,7 @@ Public Class Pruebas
 
     <Fact>
     Public Sub Cerramiento_AlRevesConLaCasilla_YCancelarNoCambiaNada()
-        Using lector As New IO.StreamReader(RutaEjemplo())
-            Global.ecoMat.My.MyProject.Forms.tabla_aux.datos = CType(New Xml.Serialization.XmlSerializer(GetType(clsDatosCte)).Deserialize(lector), clsDatosCte)
-        End Using
+        Global.ecoMat.My.MyProject.Forms.tabla_aux.datos = clsDatosCte.Leer(RutaEjemplo())
         Using d As New SeleccionCerramientos
             d.Show()
             d.lstCerramientos.SelectedItem = "Muro de hormigon"
