@@ -94,6 +94,7 @@ Public Class Form1
             dblRsi = Double.Parse(txtRsi.Text, CultureInfo.CurrentCulture.NumberFormat)
         Catch ex As Exception
             MsgBox(kvIdiomas(9 + ipos), MsgBoxStyle.Critical, "Error")
+            Return
         End Try
 
         If GLO.units = "i" Then
@@ -191,13 +192,18 @@ Public Class Form1
         'Guardar valores de RSI y RSE
         If (txtRsi.Text <> String.Empty) Then
 
-            If GLO.units = "i" Then
-                GLO.ri = Double.Parse(txtRsi.Text, (CultureInfo.CurrentCulture.NumberFormat)) * 0.176110184
-                GLO.re = Double.Parse(txtRse.Text, (CultureInfo.CurrentCulture.NumberFormat)) * 0.176110184
-            Else
-                GLO.ri = Double.Parse(txtRsi.Text, (CultureInfo.CurrentCulture.NumberFormat))
-                GLO.re = Double.Parse(txtRse.Text, (CultureInfo.CurrentCulture.NumberFormat))
-            End If
+            ' A box that does not hold a number stops the saving there, so it keeps its last saved
+            ' value, and so does Rse when Rsi is the bad one.
+            Try
+                If GLO.units = "i" Then
+                    GLO.ri = Double.Parse(txtRsi.Text, (CultureInfo.CurrentCulture.NumberFormat)) * 0.176110184
+                    GLO.re = Double.Parse(txtRse.Text, (CultureInfo.CurrentCulture.NumberFormat)) * 0.176110184
+                Else
+                    GLO.ri = Double.Parse(txtRsi.Text, (CultureInfo.CurrentCulture.NumberFormat))
+                    GLO.re = Double.Parse(txtRse.Text, (CultureInfo.CurrentCulture.NumberFormat))
+                End If
+            Catch ex As Exception
+            End Try
         End If
 
     End Sub
@@ -258,6 +264,14 @@ Public Class Form1
 
         Dim dbleqwm2cwatts As Double = 0.176110184
         Dim kClipBoard As String
+        Dim dblValor As Double
+
+        ' A box that does not hold a number leaves the units as they are, with Calculate's message.
+        If Not Double.TryParse(txtRsi.Text, NumberStyles.Float Or NumberStyles.AllowThousands, CultureInfo.CurrentCulture.NumberFormat, dblValor) _
+            OrElse Not Double.TryParse(txtRse.Text, NumberStyles.Float Or NumberStyles.AllowThousands, CultureInfo.CurrentCulture.NumberFormat, dblValor) Then
+            MsgBox(kvIdiomas(9 + If(GLO.lang = "en", CInt(kvIdiomas.Length / 2), 0)), MsgBoxStyle.Critical, "Error")
+            Return
+        End If
 
         'Hacer la conversión de metro a pies o de pies a metros
         If (GLO.units = "m") Then

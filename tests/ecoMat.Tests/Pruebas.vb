@@ -52,12 +52,23 @@ Public Class Pruebas
                                             cierre.Stop()
                                             mostrado = principal.txtRsi.Text
                                             principal.txtRsi.Text = "0.25"
+                                            ' An Rse that is not a number must close with no error.
+                                            principal.txtRse.Text = "abc"
                                             principal.Close()
                                         End If
                                     End Sub
             cierre.Start()
             Global.ecoMat.My.MySettings.Default.separacion = 0
+            ' Notes an error that a window event lets out, and ends the run as Mono does then.
+            Dim fallos As New List(Of Exception)
+            Dim anotar As Threading.ThreadExceptionEventHandler = Sub(s, e)
+                                                                      fallos.Add(e.Exception)
+                                                                      Application.Exit()
+                                                                  End Sub
+            AddHandler Application.ThreadException, anotar
             Global.ecoMat.My.MyProject.Application.Run(New String() {})
+            RemoveHandler Application.ThreadException, anotar
+            Assert.Empty(fallos)
             Assert.Equal("Form3:IdAcercaDe", u.Vistos(0))
             Assert.Equal("0.2", mostrado)
             Assert.Equal(0.25, Global.ecoMat.My.MySettings.Default.separacion)
@@ -117,6 +128,7 @@ Public Class Pruebas
             f.txtRsi.Text = "abc"
             f.Button2.PerformClick()
             Assert.Contains(u.Vistos, Function(v) v.EndsWith(":Error"))
+            Assert.Equal("", Resultados(f).Trim())
             f.Close()
         End Using
     End Sub
@@ -147,6 +159,13 @@ Public Class Pruebas
             f.miUnidades.PerformClick()
             Assert.Equal("0.13 0.04", f.txtRsi.Text & " " & f.txtRse.Text)
             Assert.Equal("0.56 1.34 0.51 5.87", Resultados(f))
+
+            ' A box that is not a number keeps the units and shows the error.
+            f.txtRse.Text = "abc"
+            f.miUnidades.PerformClick()
+            Assert.Equal("m", GLO.units)
+            Assert.Equal("0.13 abc", f.txtRsi.Text & " " & f.txtRse.Text)
+            Assert.EndsWith(":Error", u.Vistos.Last())
             f.Close()
         End Using
     End Sub
