@@ -158,10 +158,10 @@ Public Class Form1
     End Sub
 
     ''' <summary>
-    ''' Despite the name, this runs on form activation. It sets the designer's green on the title
-    ''' areas, and the Deactivate handler below turns them gray.
+    ''' Runs on form activation. It sets the designer's green on the title areas, and the
+    ''' Deactivate handler below turns them gray.
     ''' </summary>
-    Private Sub ktxtR_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
+    Private Sub Form1_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
 
         'Colorear áreas alrededor del formulario
         lbltitulo.BackColor = Color.FromArgb(168, 198, 67)
@@ -172,7 +172,7 @@ Public Class Form1
 
     End Sub
 
-    Private Sub ktxtR_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Deactivate
+    Private Sub Form1_Deactivate(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Deactivate
 
         'Colorear áreas alrededor del formulario
         lbltitulo.BackColor = Color.Gray
@@ -215,18 +215,18 @@ Public Class Form1
         End If
         'Si empezamos el programa leyendo el registro por primera vez, nos fijamos en el idioma del objeto de datos y traducimos las palabras aquí.
         If (GLO.lang = "i") Then
-            Dim numform As Form2 = New Form2
+            Dim formIdioma As Form2 = New Form2
             If (System.Globalization.CultureInfo.CurrentCulture.TwoLetterISOLanguageName = "es") Then
-                numform.txtEspanol.Checked = True
+                formIdioma.txtEspanol.Checked = True
             Else
-                numform.txtEnglish.Checked = True
+                formIdioma.txtEnglish.Checked = True
             End If
-            numform.ShowDialog()
+            formIdioma.ShowDialog()
 
 
             GLO.lang = "es"
 
-            If numform.txtEnglish.Checked Then
+            If formIdioma.txtEnglish.Checked Then
                 GLO.lang = "en"
             End If
         End If
@@ -320,11 +320,11 @@ Public Class Form1
         End If
     End Sub
 
-    Private Sub ktxtR_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtRsi.TextChanged
+    Private Sub ktxtRsi_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtRsi.TextChanged
 
     End Sub
 
-    Private Sub ktxtR_Leave_d(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtRse.TextChanged
+    Private Sub ktxtRse_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtRse.TextChanged
 
     End Sub
 
@@ -354,7 +354,7 @@ Public Class Form1
 
     End Sub
 
-    Private Sub kVertanaAcercaDe(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnacerca.Click
+    Private Sub kVentanaAcercaDe(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnacerca.Click
         kComprobacionesIncorrecta()
     End Sub
 
@@ -366,7 +366,7 @@ Public Class Form1
     ''' The form has no border, so dragging is done by hand. The pointer's offset from the form's
     ''' corner is stored here.
     ''' </summary>
-    Private Sub FormCTE_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseDown, GroupBox2.MouseDown, GroupBox1.MouseDown, lbltitulo.MouseDown
+    Private Sub Form1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseDown, GroupBox2.MouseDown, GroupBox1.MouseDown, lbltitulo.MouseDown
 
         'Almacenar la posición del puntero del ratón
         clientToolTitleLeft = MousePosition.X - Me.Location.X
@@ -377,7 +377,7 @@ Public Class Form1
 
     End Sub
 
-    Private Sub FormCTE_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseMove, GroupBox2.MouseMove, GroupBox1.MouseMove, lbltitulo.MouseMove
+    Private Sub Form1_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseMove, GroupBox2.MouseMove, GroupBox1.MouseMove, lbltitulo.MouseMove
 
         'Mover el formulario.
         If (e.Button = MouseButtons.Left) Then
