@@ -18,6 +18,7 @@ Public Class Form1
     Private kiPosicionInicioMsgsEspañol As Integer = 0
     Private kiGrosor As Integer = 0
     Private ksegdia As Integer
+    Private Const kdblFactorImperial As Double = 0.176110184 'ft2·°F·h/Btu en m2·°C/W
     Private kcadTemporal As String
     Private kbtxtBHasFocus As Boolean = False
 
@@ -100,8 +101,8 @@ Public Class Form1
         If GLO.units = "i" Then
             ' Converts ft²·°F·h/Btu to m²·°C/W, so every calculation below runs in metric. For
             ' example, 1.0 imperial becomes 0.176.
-            dblRse *= 0.176110184
-            dblRsi *= 0.176110184
+            dblRse *= kdblFactorImperial
+            dblRsi *= kdblFactorImperial
         End If
 
         kRse = New clsResistenciaSuperficial(dblRse)
@@ -143,17 +144,17 @@ Public Class Form1
 
         dblFactor = 1
         If GLO.units = "i" Then
-            dblFactor = 0.176110184
+            dblFactor = kdblFactorImperial
         End If
 
         ' Only U and admittance are converted to imperial. Decrement and lag are unitless or in
         ' time, so they are shown as computed. For example, Rtotal = 2 gives U = 0.5 metric, which
         ' displays as 0.09 imperial.
-        txtU.Text = CStr(Math.Round(dblFactor / dblRTotal, 2)).Replace(CChar(","), CChar("."))
-        txtAdmitancia.Text = CStr(Math.Round(dblFactor * kRespuesta.Admitancia.Modulo(), 2)).Replace(CChar(","), CChar("."))
-        txtDecremento.Text = CStr(Math.Round(kRespuesta.Decremento, 2)).Replace(CChar(","), CChar("."))
+        txtU.Text = CStr(Math.Round(dblFactor / dblRTotal, 2)).Replace(","c, "."c)
+        txtAdmitancia.Text = CStr(Math.Round(dblFactor * kRespuesta.Admitancia.Modulo(), 2)).Replace(","c, "."c)
+        txtDecremento.Text = CStr(Math.Round(kRespuesta.Decremento, 2)).Replace(","c, "."c)
         ' The sign of Desfase is inverted before display.
-        txtLag.Text = CStr(Math.Round(-kRespuesta.Desfase, 2)).Replace(CChar(","), CChar("."))
+        txtLag.Text = CStr(Math.Round(-kRespuesta.Desfase, 2)).Replace(","c, "."c)
 
     End Sub
 
@@ -196,11 +197,11 @@ Public Class Form1
             ' value, and so does Rse when Rsi is the bad one.
             Try
                 If GLO.units = "i" Then
-                    GLO.ri = Double.Parse(txtRsi.Text, (CultureInfo.CurrentCulture.NumberFormat)) * 0.176110184
-                    GLO.re = Double.Parse(txtRse.Text, (CultureInfo.CurrentCulture.NumberFormat)) * 0.176110184
+                    GLO.ri = Double.Parse(txtRsi.Text, CultureInfo.CurrentCulture.NumberFormat) * kdblFactorImperial
+                    GLO.re = Double.Parse(txtRse.Text, CultureInfo.CurrentCulture.NumberFormat) * kdblFactorImperial
                 Else
-                    GLO.ri = Double.Parse(txtRsi.Text, (CultureInfo.CurrentCulture.NumberFormat))
-                    GLO.re = Double.Parse(txtRse.Text, (CultureInfo.CurrentCulture.NumberFormat))
+                    GLO.ri = Double.Parse(txtRsi.Text, CultureInfo.CurrentCulture.NumberFormat)
+                    GLO.re = Double.Parse(txtRse.Text, CultureInfo.CurrentCulture.NumberFormat)
                 End If
             Catch ex As Exception
             End Try
@@ -216,7 +217,7 @@ Public Class Form1
         'Si empezamos el programa leyendo el registro por primera vez, nos fijamos en el idioma del objeto de datos y traducimos las palabras aquí.
         If (GLO.lang = "i") Then
             Dim formIdioma As Form2 = New Form2
-            If (System.Globalization.CultureInfo.CurrentCulture.TwoLetterISOLanguageName = "es") Then
+            If (CultureInfo.CurrentCulture.TwoLetterISOLanguageName = "es") Then
                 formIdioma.txtEspanol.Checked = True
             Else
                 formIdioma.txtEnglish.Checked = True
@@ -241,8 +242,8 @@ Public Class Form1
         If (GLO.units = "i") Then
             ' In imperial mode, the saved SI values are converted for the boxes. For example,
             ' 0.123 / 0.176110184 gives 0.698.
-            txtRsi.Text = CStr(Math.Round((GLO.ri / 0.176110184), 3))
-            txtRse.Text = CStr(Math.Round((GLO.re / 0.176110184), 3))
+            txtRsi.Text = CStr(Math.Round(GLO.ri / kdblFactorImperial, 3))
+            txtRse.Text = CStr(Math.Round(GLO.re / kdblFactorImperial, 3))
         End If
 
         MostrarMensajes()
@@ -262,7 +263,6 @@ Public Class Form1
 
     Private Sub kCambiarUnidades(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles miUnidades.Click
 
-        Dim dbleqwm2cwatts As Double = 0.176110184
         Dim kClipBoard As String
         Dim dblValor As Double
 
@@ -278,12 +278,12 @@ Public Class Form1
             GLO.units = "i"
             ' Values are rounded to 3 decimals on each switch. For example, 0.13 becomes 0.738 and
             ' then 0.130 again.
-            txtRsi.Text = CStr(Math.Round(Double.Parse(txtRsi.Text, (CultureInfo.CurrentCulture.NumberFormat)) / dbleqwm2cwatts, 3))
-            txtRse.Text = CStr(Math.Round(Double.Parse(txtRse.Text, (CultureInfo.CurrentCulture.NumberFormat)) / dbleqwm2cwatts, 3))
+            txtRsi.Text = CStr(Math.Round(Double.Parse(txtRsi.Text, CultureInfo.CurrentCulture.NumberFormat) / kdblFactorImperial, 3))
+            txtRse.Text = CStr(Math.Round(Double.Parse(txtRse.Text, CultureInfo.CurrentCulture.NumberFormat) / kdblFactorImperial, 3))
         Else
             GLO.units = "m"
-            txtRsi.Text = CStr(Math.Round(Double.Parse(txtRsi.Text, (CultureInfo.CurrentCulture.NumberFormat)) * dbleqwm2cwatts, 3))
-            txtRse.Text = CStr(Math.Round(Double.Parse(txtRse.Text, (CultureInfo.CurrentCulture.NumberFormat)) * dbleqwm2cwatts, 3))
+            txtRsi.Text = CStr(Math.Round(Double.Parse(txtRsi.Text, CultureInfo.CurrentCulture.NumberFormat) * kdblFactorImperial, 3))
+            txtRse.Text = CStr(Math.Round(Double.Parse(txtRse.Text, CultureInfo.CurrentCulture.NumberFormat) * kdblFactorImperial, 3))
         End If
 
         MostrarMensajes()
@@ -332,7 +332,7 @@ Public Class Form1
         Try
             ' Accepts a comma or a dot, parses with the invariant culture, and writes the value
             ' back through CStr in the current culture's format.
-            txtRse.Text = CStr(Double.Parse(txtRse.Text.Replace(CChar(","), CChar(".")), CultureInfo.InvariantCulture))
+            txtRse.Text = CStr(Double.Parse(txtRse.Text.Replace(","c, "."c), CultureInfo.InvariantCulture))
         Catch ex As Exception
         End Try
         kbtxtBHasFocus = True
@@ -340,7 +340,7 @@ Public Class Form1
 
     Private Sub ktxtRsi_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtRsi.Validated
         Try
-            txtRsi.Text = CStr(Double.Parse(txtRsi.Text.Replace(CChar(","), CChar(".")), CultureInfo.InvariantCulture))
+            txtRsi.Text = CStr(Double.Parse(txtRsi.Text.Replace(","c, "."c), CultureInfo.InvariantCulture))
         Catch ex As Exception
         End Try
         kbtxtBHasFocus = True
