@@ -151,7 +151,7 @@ Public Class Form1
         ' time, so they are shown as computed. For example, Rtotal = 2 gives U = 0.5 metric, which
         ' displays as 0.09 imperial.
         txtU.Text = CStr(Math.Round(dblFactor / dblRTotal, 2)).Replace(","c, "."c)
-        txtAdmitancia.Text = CStr(Math.Round(dblFactor * kRespuesta.Admitancia.Modulo(), 2)).Replace(","c, "."c)
+        txtAdmitancia.Text = CStr(Math.Round(dblFactor * kRespuesta.Admitancia.Magnitude, 2)).Replace(","c, "."c)
         txtDecremento.Text = CStr(Math.Round(kRespuesta.Decremento, 2)).Replace(","c, "."c)
         ' The sign of Desfase is inverted before display.
         txtLag.Text = CStr(Math.Round(-kRespuesta.Desfase, 2)).Replace(","c, "."c)

@@ -1,5 +1,4 @@
 Imports System.Numerics
-Imports System.Runtime.CompilerServices
 
 ''' <summary>
 ''' Thermal response of the wall from its transfer matrix Z (outer face first), the period in
@@ -19,13 +18,3 @@ Public Class clsRespuestaTermica
     End Sub
 
 End Class
-
-Public Module mdlComplejos
-
-    ''' <summary>Modulus of a complex value.</summary>
-    <Extension()> _
-    Public Function Modulo(ByVal c As Complex) As Double
-        Return c.Magnitude
-    End Function
-
-End Module
