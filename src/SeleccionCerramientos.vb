@@ -5,26 +5,26 @@ Public Class SeleccionCerramientos
         ' holds.
         My.Computer.Clipboard.Clear()
         Me.DialogResult = Windows.Forms.DialogResult.OK
-        Dim i, j, ii, cont_aux, i_ini, k As Integer
+        Dim i, hasta, ii, desde, paso, k As Integer
         Dim texto As String
 
         texto = lstCerramientos.Text 'Para leer de la lista de elementos el cerramiento seleccionado
-        cont_aux = 0
-        i_ini = 1
+        desde = 0
+        paso = 1
 
         For i = 0 To tabla_aux.datos.Cerramientos_Agrupados.Count - 1
             If tabla_aux.datos.Cerramientos_Agrupados(i).Nombre_Cerramiento = texto Then
-                j = tabla_aux.datos.Cerramientos_Agrupados(i).Nombres_Elementos.Count - 1
+                hasta = tabla_aux.datos.Cerramientos_Agrupados(i).Nombres_Elementos.Count - 1
                 ' Ticked reverses the walk to run from the last layer to the first; otherwise it
                 ' runs first to last.
                 If chksuelo.Checked Then 'Mira si se pone el suelo
-                    cont_aux = tabla_aux.datos.Cerramientos_Agrupados(i).Nombres_Elementos.Count - 1
-                    j = 0
-                    i_ini = -1
+                    desde = tabla_aux.datos.Cerramientos_Agrupados(i).Nombres_Elementos.Count - 1
+                    hasta = 0
+                    paso = -1
                 End If
                 ' With no layers the bounds run 0 to -1 upwards or -1 to 0 downwards, so nothing
                 ' is copied.
-                For ii = cont_aux To j Step i_ini
+                For ii = desde To hasta Step paso
 
                     Dim nombre_elemento As String = tabla_aux.datos.Cerramientos_Agrupados(i).Nombres_Elementos(ii)
                     ' Every element whose ID matches adds a row; an unmatched ID adds none.
