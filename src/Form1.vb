@@ -218,16 +218,16 @@ Public Class Form1
         If (GLO.lang = "i") Then
             Dim formIdioma As Form2 = New Form2
             If (CultureInfo.CurrentCulture.TwoLetterISOLanguageName = "es") Then
-                formIdioma.txtEspanol.Checked = True
+                formIdioma.rbEspanol.Checked = True
             Else
-                formIdioma.txtEnglish.Checked = True
+                formIdioma.rbEnglish.Checked = True
             End If
             formIdioma.ShowDialog()
 
 
             GLO.lang = "es"
 
-            If formIdioma.txtEnglish.Checked Then
+            If formIdioma.rbEnglish.Checked Then
                 GLO.lang = "en"
             End If
         End If

@@ -23,16 +23,16 @@ Partial Class Form2
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
         Me.GroupBox1 = New System.Windows.Forms.GroupBox()
-        Me.txtEnglish = New System.Windows.Forms.RadioButton()
-        Me.txtEspanol = New System.Windows.Forms.RadioButton()
+        Me.rbEnglish = New System.Windows.Forms.RadioButton()
+        Me.rbEspanol = New System.Windows.Forms.RadioButton()
         Me.Button1 = New System.Windows.Forms.Button()
         Me.GroupBox1.SuspendLayout()
         Me.SuspendLayout()
         '
         'GroupBox1
         '
-        Me.GroupBox1.Controls.Add(Me.txtEnglish)
-        Me.GroupBox1.Controls.Add(Me.txtEspanol)
+        Me.GroupBox1.Controls.Add(Me.rbEnglish)
+        Me.GroupBox1.Controls.Add(Me.rbEspanol)
         Me.GroupBox1.Location = New System.Drawing.Point(12, 12)
         Me.GroupBox1.Name = "GroupBox1"
         Me.GroupBox1.Size = New System.Drawing.Size(118, 88)
@@ -40,27 +40,27 @@ Partial Class Form2
         Me.GroupBox1.TabStop = False
         Me.GroupBox1.Text = "Idioma"
         '
-        'txtEnglish
+        'rbEnglish
         '
-        Me.txtEnglish.AutoSize = True
-        Me.txtEnglish.Location = New System.Drawing.Point(27, 58)
-        Me.txtEnglish.Name = "txtEnglish"
-        Me.txtEnglish.Size = New System.Drawing.Size(59, 17)
-        Me.txtEnglish.TabIndex = 1
-        Me.txtEnglish.TabStop = True
-        Me.txtEnglish.Text = "English"
-        Me.txtEnglish.UseVisualStyleBackColor = True
+        Me.rbEnglish.AutoSize = True
+        Me.rbEnglish.Location = New System.Drawing.Point(27, 58)
+        Me.rbEnglish.Name = "rbEnglish"
+        Me.rbEnglish.Size = New System.Drawing.Size(59, 17)
+        Me.rbEnglish.TabIndex = 1
+        Me.rbEnglish.TabStop = True
+        Me.rbEnglish.Text = "English"
+        Me.rbEnglish.UseVisualStyleBackColor = True
         '
-        'txtEspanol
+        'rbEspanol
         '
-        Me.txtEspanol.AutoSize = True
-        Me.txtEspanol.Location = New System.Drawing.Point(27, 35)
-        Me.txtEspanol.Name = "txtEspanol"
-        Me.txtEspanol.Size = New System.Drawing.Size(63, 17)
-        Me.txtEspanol.TabIndex = 0
-        Me.txtEspanol.TabStop = True
-        Me.txtEspanol.Text = "Español"
-        Me.txtEspanol.UseVisualStyleBackColor = True
+        Me.rbEspanol.AutoSize = True
+        Me.rbEspanol.Location = New System.Drawing.Point(27, 35)
+        Me.rbEspanol.Name = "rbEspanol"
+        Me.rbEspanol.Size = New System.Drawing.Size(63, 17)
+        Me.rbEspanol.TabIndex = 0
+        Me.rbEspanol.TabStop = True
+        Me.rbEspanol.Text = "Español"
+        Me.rbEspanol.UseVisualStyleBackColor = True
         '
         'Button1
         '
@@ -92,7 +92,7 @@ Partial Class Form2
 
     End Sub
     Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
-    Friend WithEvents txtEnglish As System.Windows.Forms.RadioButton
-    Friend WithEvents txtEspanol As System.Windows.Forms.RadioButton
+    Friend WithEvents rbEnglish As System.Windows.Forms.RadioButton
+    Friend WithEvents rbEspanol As System.Windows.Forms.RadioButton
     Friend WithEvents Button1 As System.Windows.Forms.Button
 End Class

@@ -83,8 +83,8 @@ Public Class Pruebas
         Using u As New Usuario(Sub(d)
                                    Dim idioma = TryCast(d, Form2)
                                    If idioma Is Nothing Then Return
-                                   preseleccion = If(idioma.txtEspanol.Checked, "es", "en")
-                                   idioma.txtEspanol.Checked = True
+                                   preseleccion = If(idioma.rbEspanol.Checked, "es", "en")
+                                   idioma.rbEspanol.Checked = True
                                    idioma.Button1.PerformClick()
                                End Sub)
             Dim f = Abrir("i", "m")
